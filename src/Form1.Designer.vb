@@ -100,6 +100,7 @@ Partial Class Form1
         '
         'NotifyIcon2
         '
+        Me.NotifyIcon2.ContextMenuStrip = Me.ContextMenuStrip1
         Me.NotifyIcon2.Icon = CType(resources.GetObject("NotifyIcon2.Icon"), System.Drawing.Icon)
         Me.NotifyIcon2.Text = "Calculator v1.1 Beta"
         Me.NotifyIcon2.Visible = True

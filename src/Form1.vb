@@ -1,6 +1,6 @@
 Public Class Form1
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, CalcToolStripMenuItem.Click
         Form2.Show()
         Me.Close()
     End Sub
