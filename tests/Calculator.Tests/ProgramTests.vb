@@ -37,6 +37,7 @@ Public MustInherit Class UpdateServerTest
         Next
         server.Stop()
         Environment.CurrentDirectory = previousFolder
+        IO.Directory.Delete(served, True)
     End Sub
 End Class
 
