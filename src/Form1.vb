@@ -66,6 +66,11 @@ Public Class Form1
 
     Private Sub EndToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EndToolStripMenuItem.Click
         NotifyIcon2.ShowBalloonTip(3000, "Info", "Anwendung geschlossen.", ToolTipIcon.Info)
-        Me.Close()
+        ' Closing disposes the tray icon and its balloon, so the form only hides until the balloon's
+        ' time is up.
+        Me.Hide()
+        Dim closeTimer As New Timer(Me.components) With {.Interval = 3000}
+        AddHandler closeTimer.Tick, Sub() Me.Close()
+        closeTimer.Start()
     End Sub
 End Class

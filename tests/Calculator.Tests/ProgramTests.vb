@@ -93,6 +93,11 @@ Public Class ProgramTests
         form = ShowForm1()
         items = form.NotifyIcon2.ContextMenuStrip.Items
         items.OfType(Of ToolStripMenuItem)().Single(Function(item) item.Text = "Beenden").PerformClick()
+        ' Form1 closes once its balloon's three seconds are up.
+        Dim deadline As Date = Date.Now.AddSeconds(10)
+        Do Until form.IsDisposed OrElse Date.Now > deadline
+            Application.DoEvents()
+        Loop
         Assert.True(form.IsDisposed)
     End Sub
 End Class
